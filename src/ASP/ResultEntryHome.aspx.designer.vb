@@ -8,6 +8,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Public Class labresult_resultentryhome_aspx
     Inherits Global.LR_ResultEntryHome
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
 
