@@ -12,7 +12,7 @@ PSQL="psql -h localhost -U labresult -d labresult -q -v ON_ERROR_STOP=1"
 
 install() {
     local need=""
-    for p in mono-fastcgi-server4 nginx-light postgresql; do
+    for p in mono-fastcgi-server4 libmono-system-web-extensions4.0-cil nginx-light postgresql curl; do
         dpkg -s $p >/dev/null 2>&1 || need="$need $p"
     done
     if [ -n "$need" ]; then
@@ -37,15 +37,18 @@ start() {
     $PSQL -f db/schema.sql
 
     mkdir -p .run
+    # stop a site started before, from this or another checkout
     pkill -f fastcgi-mono-server4 || true
-    [ -f .run/nginx.pid ] && nginx -p "$ROOT/.run" -c nginx.conf -s stop 2>/dev/null || true
+    pkill -f "nginx: master process nginx -p" || true
+    sleep 1
     sed -e "s|@PORT@|$PORT|; s|@FASTCGI_PORT@|$FASTCGI_PORT|; s|@ROOT@|$ROOT/src|" nginx.conf > .run/nginx.conf
     nohup fastcgi-mono-server4 --applications=/:"$ROOT/src" --socket=tcp:127.0.0.1:"$FASTCGI_PORT" > .run/fastcgi.log 2>&1 &
     nginx -p "$ROOT/.run" -c nginx.conf
     for i in $(seq 60); do
-        curl -s -o /dev/null "http://127.0.0.1:$PORT/Login.aspx" && break
+        curl -sf -o /dev/null "http://127.0.0.1:$PORT/Login.aspx" && break
         sleep 1
     done
+    curl -sf -o /dev/null "http://127.0.0.1:$PORT/Login.aspx" || { echo "the site did not start: see .run/" >&2; exit 1; }
     echo "Sign in: http://127.0.0.1:$PORT/Login.aspx"
 }
 
