@@ -7,7 +7,7 @@ cd "$(dirname "$0")"
 ROOT=$PWD
 PORT=${PORT:-8080}
 FASTCGI_PORT=${FASTCGI_PORT:-9000}
-export PGPASSWORD=labresult
+export PGPASSWORD=labresult PGOPTIONS=--client-min-messages=warning
 PSQL="psql -h localhost -U labresult -d labresult -q -v ON_ERROR_STOP=1"
 
 install() {
