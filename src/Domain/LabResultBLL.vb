@@ -3,17 +3,20 @@ Imports Cylaza.Mediware.CAS.Core
 Namespace Cylaza.Mediware.CAS.Domain
     Public Class LabResultBLL
 
-        Public Function GetLabBackdaysParameter(ByVal HoCode As String) As Integer
-            Dim _Table As DataTable = DBHelper.GetDataTable("select LO_BACK_DAYS from LAB_OUTLET where HO_CODE = @HoCode", "HoCode", HoCode)
-            If _Table.Rows.Count = 0 Then Return 0
-            Return CInt(_Table.Rows(0)("LO_BACK_DAYS"))
+        'The hospital's own lab and how many days back its results list reaches
+        Private Function GetLabOutletRow(ByVal HoCode As String) As DataRow
+            Dim _Table As DataTable = DBHelper.GetDataTable("select LB_CODE, LO_BACK_DAYS from LAB_OUTLET where HO_CODE = @HoCode", "HoCode", HoCode)
+            Return _Table.Rows.Cast(Of DataRow)().FirstOrDefault()
         End Function
 
-        'The hospital's own lab
+        Public Function GetLabBackdaysParameter(ByVal HoCode As String) As Integer
+            Dim _Row As DataRow = GetLabOutletRow(HoCode)
+            Return If(_Row Is Nothing, 0, CInt(_Row("LO_BACK_DAYS")))
+        End Function
+
         Public Function GetLabOutLet(ByVal HoCode As String) As String
-            Dim _Table As DataTable = DBHelper.GetDataTable("select LB_CODE from LAB_OUTLET where HO_CODE = @HoCode", "HoCode", HoCode)
-            If _Table.Rows.Count = 0 Then Return ""
-            Return CStr(_Table.Rows(0)("LB_CODE"))
+            Dim _Row As DataRow = GetLabOutletRow(HoCode)
+            Return If(_Row Is Nothing, "", CStr(_Row("LB_CODE")))
         End Function
 
         Public Function GetLabParameter(ByVal HoCode As String, ByVal LabCode As String) As LABParameterSettingDTO
