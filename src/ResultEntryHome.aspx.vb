@@ -96,7 +96,7 @@ Partial Class LR_ResultEntryHome
             Dim _AllowedParameter As String = "BW,PW,PN,SW,WW,SR"
             If Not IsNothing(Request("SearchSelection")) Then
                 If _AllowedParameter.Contains(Request("SearchSelection")) Then
-                    item = cmbWiseSelection.Items.FindByValue(Request("SearchSelection").Trim)
+                    item = If(cmbWiseSelection.Items.FindByValue(Request("SearchSelection").Trim), cmbWiseSelection.Items.FindByValue("BW"))
                 Else
                     item = cmbWiseSelection.Items.FindByValue("BW")
                 End If
@@ -139,7 +139,7 @@ Partial Class LR_ResultEntryHome
             For Each dr In tblProcgrps.Select("", "PGC_DESC")
                 If hdnNSCode.Value <> "" Then
 
-                    If hdnNSCode.Value.Contains(dr("PG_CODE").ToString) Then
+                    If hdnNSCode.Value.Split(","c).Contains(dr("PG_CODE").ToString) Then
                         Active = " class='Active' "
                         Checked = " checked='checked' "
                         allsubProcgrps = allsubProcgrps & dr("PG_CODE") & ","
@@ -350,7 +350,7 @@ Partial Class LR_ResultEntryHome
         Dim last As Integer = 0
         For Each m As Match In Regex.Matches(source, Regex.Escape(filter), RegexOptions.IgnoreCase)
             result.Append(HttpUtility.HtmlEncode(source.Substring(last, m.Index - last)))
-            result.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(filter)).Append("</span>")
+            result.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(m.Value)).Append("</span>")
             last = m.Index + m.Length
         Next
         result.Append(HttpUtility.HtmlEncode(source.Substring(last)))

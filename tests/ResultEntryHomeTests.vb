@@ -2,7 +2,8 @@ Imports System.IO
 Imports System.Text.Json
 
 'Through the started site (nginx, fastcgi-mono-server4, the page, the BLLs, PostgreSQL) with the rows of data.sql.
-'Hospital H1 has Service# search on, H2 has it off; user U1 holds the LAB groups BIO, HEM and MIC.
+'Hospital H1 has Service# search on, H2 has it off; user U1 holds the LAB groups BIO, HEM and MIC
+'and the RAD groups HEM and HE.
 Public Class ResultEntryHomeTests
     Private Shared ReadOnly Site As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080")
     Private Const PagePath As String = "/LabResult/ResultEntryHome.aspx"
@@ -141,6 +142,9 @@ Public Class ResultEntryHomeTests
         Assert.Contains("LoadDocHome();", delta)
         Assert.Contains("setcmbsel();", delta)
         Assert.Equal("HEM,MIC", CheckedGroups(GetPage(client)))
+        'HE is a part of HEM but was not chosen
+        SaveGroups(client, "HEM")
+        Assert.Equal("HEM", CheckedGroups(GetPage(client, "?Module=RAD")))
     End Sub
 
     <Fact>
