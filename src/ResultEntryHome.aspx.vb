@@ -105,7 +105,6 @@ Partial Class LR_ResultEntryHome
             End If
             item.Selected = True
         Catch ex As Exception
-            Dim _genFn As New GenFunction
             _genFn.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " _
                                                 + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
@@ -117,12 +116,8 @@ Partial Class LR_ResultEntryHome
         Dim ProcgrpCnt As Integer
         Dim allsubProcgrps As String
         Dim Checked As String = ""
-        Dim check2 As String = ""
-        Dim substrChecked As String = ""
         Dim Active As String = ""
-        Dim strScript As String = ""
         Dim strContent As String = ""
-        Dim Strhdnscase As String = ""
         tblProcgrps.Clear()
         ProcgrpCnt = 0
         allsubProcgrps = ""
@@ -132,7 +127,6 @@ Partial Class LR_ResultEntryHome
         If Not IsNothing(Session("PgCode")) Then
             hdnNSCode.Value = Session("PgCode")
         End If
-        Strhdnscase = hdnNSCode.Value
         If tblProcgrps.Rows.Count > 0 Then
             strContent = "<ul style='padding:0px;margin-top:0px;min-width:245px !important'><span style='line-height: 18px;margin-left:0px;width:100%;box-sizing:border-box;margin-top: 0px;' class='DocSelTitle'><input type='checkbox' id='ChkAll' runat='server' style='float: left;margin-right: 19px;left:6px;top:2px'/>Change Procedure Groups</span> <img id='imgNurseClose' src='../Img/whiteclose.png' title='Close' class='BoxClose' style='background: rgb(100, 93, 93);opacity: unset;width: 14px;background: rgb(211, 71, 27);top:6px; height: 14px;padding:3px;margin-right: 0px;margin-top:18px;'>"
             strContent = strContent + "<div style='width:100%;box-sizing:border-box;max-height:265px;margin-bottom:5px;overflow-y:auto'>"
@@ -222,15 +216,11 @@ Partial Class LR_ResultEntryHome
 
     <WebMethod()> _
     Public Shared Function LoadAjax(paramData As Dictionary(Of String, String)) As String
-        Dim _PBLL As New Cylaza.Mediware.CAS.Domain.PAssessmentBLL
         Dim _BBLL As New Cylaza.Mediware.CAS.Domain.LabResultBLL
-        Dim _ISBLL As New Cylaza.Mediware.CAS.Domain.InvestigationBLL
         Dim _INBLL As New Cylaza.Mediware.CAS.Domain.InsuranceBLL
         Dim _Table As New DataTable
         Dim _StringBuilder As New StringBuilder
 
-        Dim _Doctable As New DataTable
-        Dim _DocBLL As New Cylaza.Mediware.CAS.Domain.DoctorBLL
         _StringBuilder.Append("")
         Dim _FilterItem As String = ""
 
